@@ -115,7 +115,7 @@ Public Class ClickToCallTests
         Assert.Equal("admin", Settings.phone_username)
         Assert.True(MainForm().Visible)
 
-        Click_2_call.My.MyProject.Forms.main_form.PhoneSettingsToolStripMenuItem.PerformClick()
+        MainForm().PhoneSettingsToolStripMenuItem.PerformClick()
         form.txt_username.Text = "admin"
         Settings.phone_ip = "unsaved"
         Settings.phone_username = "unsaved"
