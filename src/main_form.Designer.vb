@@ -44,7 +44,7 @@ Partial Class main_form
         Me.nfi = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.Timer = New System.Windows.Forms.Timer(Me.components)
         Me.btn_call = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btn_x = New System.Windows.Forms.Button()
         Me.MenuStrip1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
         Me.SuspendLayout()
@@ -155,11 +155,11 @@ Partial Class main_form
         Me.btn_call.Name = "btn_call"
         Me.btn_call.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btn_x
         '
-        resources.ApplyResources(Me.Button1, "Button1")
-        Me.Button1.Name = "Button1"
-        Me.Button1.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.btn_x, "btn_x")
+        Me.btn_x.Name = "btn_x"
+        Me.btn_x.UseVisualStyleBackColor = True
         '
         'main_form
         '
@@ -167,7 +167,7 @@ Partial Class main_form
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.SystemColors.Control
         resources.ApplyResources(Me, "$this")
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btn_x)
         Me.Controls.Add(Me.btn_call)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.WebBrowser)
@@ -207,6 +207,6 @@ Partial Class main_form
 
     Friend WithEvents btn_call As System.Windows.Forms.Button
     Public WithEvents nfi As System.Windows.Forms.NotifyIcon
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btn_x As System.Windows.Forms.Button
 
 End Class

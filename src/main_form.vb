@@ -99,7 +99,7 @@ Public Class main_form
                 ' than redialling the previous one.
                 Clipboard.Clear()
             End If
-            ' F9 sends the phone's X key, the same request as Button1.
+            ' F9 sends the phone's X key, the same request as btn_x.
             If GetAsyncKeyState(Keys.F9) Then
                 WebBrowser.Navigate("http://" & My.Settings.phone_username & ":" & My.Settings.phone_password & "@" & My.Settings.phone_ip & "/servlet?key=X")
             End If
@@ -141,7 +141,7 @@ Public Class main_form
         End
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btn_x_Click(sender As Object, e As EventArgs) Handles btn_x.Click
         WebBrowser.Navigate("http://" & My.Settings.phone_username & ":" & My.Settings.phone_password & "@" & My.Settings.phone_ip & "/servlet?key=X")
     End Sub
 End Class

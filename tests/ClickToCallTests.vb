@@ -65,7 +65,7 @@ Public Class ClickToCallTests
     Public Sub X_button_sends_X()
         Dim form = MainForm()
         Dim seen = phone.Actions.Count
-        form.Button1.PerformClick()
+        form.btn_x.PerformClick()
         Assert.Equal("key=X", ActionAfter(seen))
     End Sub
 
@@ -85,7 +85,7 @@ Public Class ClickToCallTests
         Dim seen = phone.Actions.Count
         ' Mono's SendKeys sends F8's Ctrl+C to this window's focused control, where the number box
         ' would copy its own text over the clipboard: the focus is on a button, with nothing to copy.
-        form.Button1.Select()
+        form.btn_x.Select()
         Clipboard.SetText("+972-3-555-1234")
         Xdotool("keydown F8")
         Pump(Function() form.txt_number.Text = "035551234")
