@@ -25,7 +25,7 @@ Partial Class main_form
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(main_form))
         Me.txt_number = New System.Windows.Forms.TextBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lbl_number = New System.Windows.Forms.Label()
         Me.WebBrowser = New System.Windows.Forms.WebBrowser()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.ActionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -54,10 +54,10 @@ Partial Class main_form
         resources.ApplyResources(Me.txt_number, "txt_number")
         Me.txt_number.Name = "txt_number"
         '
-        'Label1
+        'lbl_number
         '
-        resources.ApplyResources(Me.Label1, "Label1")
-        Me.Label1.Name = "Label1"
+        resources.ApplyResources(Me.lbl_number, "lbl_number")
+        Me.lbl_number.Name = "lbl_number"
         '
         'WebBrowser
         '
@@ -171,7 +171,7 @@ Partial Class main_form
         Me.Controls.Add(Me.btn_call)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.WebBrowser)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lbl_number)
         Me.Controls.Add(Me.txt_number)
         Me.Controls.Add(Me.MenuStrip1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -187,7 +187,7 @@ Partial Class main_form
 
     End Sub
     Friend WithEvents txt_number As System.Windows.Forms.TextBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_number As System.Windows.Forms.Label
     Friend WithEvents WebBrowser As System.Windows.Forms.WebBrowser
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
